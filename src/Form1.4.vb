@@ -18,7 +18,7 @@ Partial Public Class Form1
         Devise = GetValue("OPTIONS", "Devise", "")
         If Devise = "" Then Devise = "$"
 
-        Creation()
+        Module1.Creation()
 
         Me.Show()
 
@@ -67,7 +67,7 @@ Partial Public Class Form1
         Style = GetValue("OPTIONS", "Habillage", "")
         ' A missing or unknown style falls back to "Style 1", so Habillage always gets a style
         ' whose folder is checked first.
-        If Directory.Exists(Application.StartupPath & "\Skins\" & Style) = False Then Style = "Style 1"
+        If Style = "" Or Directory.Exists(Application.StartupPath & "\Skins\" & Style) = False Then Style = "Style 1"
         ' Habillage receives the style name as sender, as it does for menu clicks.
         Habillage(Style, Nothing)
         '-----------------------------------------
@@ -461,7 +461,7 @@ Partial Public Class Form1
 
                 ' The currency symbol is removed before conversion, so text pasted from a
                 ' formatted amount cell can be read back.
-                Montant = CType(DGVDepenses.CurrentCell.Value.ToString.Replace(Devise, "").Replace(".", ","), Double)
+                Montant = Val(DGVDepenses.CurrentCell.Value.ToString.Replace(Devise, "").Replace(",", "."))
 
                 If Devise = "$" Then
                     DGVDepenses.CurrentCell.Value = Format(Montant, Devise & "0.00")
@@ -589,7 +589,7 @@ Partial Public Class Form1
             'Gestion colonne montant
             If DGVVentilations.CurrentCell.ColumnIndex = 2 Then
 
-                Montant = CType(DGVVentilations.CurrentCell.Value.ToString.Replace(Devise, "").Replace(".", ","), Double)
+                Montant = Val(DGVVentilations.CurrentCell.Value.ToString.Replace(Devise, "").Replace(",", "."))
 
                 If Devise = "$" Then
                     DGVVentilations.CurrentCell.Value = Format(Montant, Devise & "0.00")

@@ -20,8 +20,8 @@ Public Class FormPrevisions
         DGVDepenses.ContextMenuStrip = ContextMenuStripD
         DGVRessources.ContextMenuStrip = ContextMenuStripR
         '' Application des modules
-        Call Creation()
-        Call Chargement()
+        Call ModulePrevisions.Creation()
+        Call ModulePrevisions.Chargement()
     End Sub
     Private Sub FormPrevisions_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -33,7 +33,7 @@ Public Class FormPrevisions
             FClose = MsgBox("Do you want to save before leaving this page?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.Question)
             If FClose = MsgBoxResult.Yes Then
                 'Enregistrement
-                Call Enregistrements()
+                Call ModulePrevisions.Enregistrements()
             End If
             If FClose = MsgBoxResult.Cancel Then
                 e.Cancel = True   'NE PAS FERMER
@@ -65,7 +65,7 @@ Public Class FormPrevisions
             Else
                 DGVDepenses(1, e.RowIndex).Value = Format(value, "0.00 " + Devise)
             End If
-            Call Calculs()
+            Call ModulePrevisions.Calculs()
         End If
         ' Editing any column, not only the amount, marks the form unsaved.
         ButtonRec.Enabled = True
@@ -79,7 +79,7 @@ Public Class FormPrevisions
             Else
                 DGVRessources(1, e.RowIndex).Value = Format(value, "0.00 " + Devise)
             End If
-            Call Calculs()
+            Call ModulePrevisions.Calculs()
         End If
         ButtonRec.Enabled = True
     End Sub
@@ -110,7 +110,7 @@ Public Class FormPrevisions
         End If
     End Sub
     Private Sub ButtonRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRec.Click
-        Call Enregistrements()
+        Call ModulePrevisions.Enregistrements()
         ButtonRec.Enabled = False
     End Sub
     ' Gestion des menus contextuels : trier et supprimer.
@@ -122,7 +122,7 @@ Public Class FormPrevisions
         Try
             If MsgBox("Do you want to remove the line?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = vbYes Then
                 DGVDepenses.Rows.RemoveAt(DGVDepenses.CurrentRow.Index)
-                Call Calculs()
+                Call ModulePrevisions.Calculs()
                 ButtonRec.Enabled = True
             End If
         Catch ex As Exception
@@ -138,7 +138,7 @@ Public Class FormPrevisions
         Try
             If MsgBox("Do you want to remove the line?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = vbYes Then
                 DGVRessources.Rows.RemoveAt(DGVRessources.CurrentRow.Index)
-                Call Calculs()
+                Call ModulePrevisions.Calculs()
                 ButtonRec.Enabled = True
             End If
         Catch ex As Exception

@@ -159,7 +159,7 @@ Module Module1
         ' Style changes before the image loads, so a missing Skins\<Style>\Form.jpg throws after
         ' Style is set and before the choice is saved to the INI file.
         Style = sender.ToString
-        Form1.BackgroundImage = Image.FromFile(Application.StartupPath & "\Skins\" & Style & "\Form.jpg")
+        Form1.BackgroundImage = Image.FromFile(IO.Path.Combine(Application.StartupPath, "Skins", Style, "Form.jpg"))
         ' The skin is saved under OPTIONS/Habillage with the item text as its value.
         ModuleINI.SetValue("OPTIONS", "Habillage", sender.ToString, "")
     End Sub
@@ -313,6 +313,21 @@ Module Module1
             FormSearch.DataGridView1.ClearSelection()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Right-aligns each caption label against its total label in both forms: the caption's right
+    ''' edge lands on the total's left edge.
+    ''' </summary>
+    Sub EmapgementLabels()
+        With Form1
+            .Label4.Left = .LabelTotalDepenses.Left - .Label4.Width
+            .Label6.Left = .LabelTotalRessouces.Left - .Label6.Width
+        End With
+        With FormPrevisions
+            .Label1.Left = .LabelTotalDepenses.Left - .Label1.Width
+            .Label6.Left = .LabelTotalRessouces.Left - .Label6.Width
+        End With
     End Sub
 
 End Module
