@@ -13,7 +13,7 @@ Public Class FormGraphic
         Me.Left = Form1.Left + (Form1.Width / 2) - (Me.Width / 2)
 
         ' The path depends on Style; Image.FromFile throws if that skin folder has no Graphic.jpg.
-        Me.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\Skins\" & Style & "\Graphic.jpg")
+        Me.BackgroundImage = System.Drawing.Image.FromFile(IO.Path.Combine(Application.StartupPath, "Skins", Style, "Graphic.jpg"))
 
         Me.Icon = Form1.Icon
 

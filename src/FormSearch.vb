@@ -36,7 +36,7 @@ Public Class FormSearch
         Left = Form1.Left + Form1.Width / 2 - Me.Width / 2
 
         'initialisation de la fenêtre et de la datagridview1
-        BackgroundImage = Image.FromFile(Application.StartupPath + "\Skins\" + Style + "\Search.jpg")
+        BackgroundImage = Image.FromFile(Path.Combine(Application.StartupPath, "Skins", Style, "Search.jpg"))
         Icon = Form1.Icon
         Dim n As Integer
         With DataGridView1
@@ -170,9 +170,8 @@ Public Class FormSearch
                 If Trouve = True Then
                     'On supprime le ".ini" pour ne conserver que le "01 2011" par exemple
                     Fichier = tableau.Item(y)
-                    ' This strips the same folder prefix used by GetFiles, leaving only the file
-                    ' name.
-                    Fichier = Fichier.Replace(Application.StartupPath + "\Données\", "")
+                    ' Only the file name is kept, whatever separator GetFiles used in the path.
+                    Fichier = Path.GetFileName(Fichier)
                     Fichier = Fichier.Replace(".ini", "")
                     ' A six-character name gets "-0" in place of its space, padding the part after
                     ' the space to two digits; longer names just get "-". The day from the entry
