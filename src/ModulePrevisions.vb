@@ -83,7 +83,7 @@ Module ModulePrevisions
             ' The placeholder new row holds no amount and is excluded.
             If Not FormPrevisions.DGVRessources.Rows(i).IsNewRow Then
                 ' Accepts either decimal separator, e.g. "12,50" becomes 12.5.
-                Montant = Montant + Val(Replace(FormPrevisions.DGVRessources.Item(1, i).Value, ",", "."))
+                Montant = Montant + Val(Replace(Replace(FormPrevisions.DGVRessources.Item(1, i).Value, Devise, ""), ",", "."))
             End If
         Next
         If Devise = "$" Then
@@ -95,7 +95,7 @@ Module ModulePrevisions
         Montant = 0
         For i = 0 To FormPrevisions.DGVDepenses.RowCount - 1
             If Not FormPrevisions.DGVDepenses.Rows(i).IsNewRow Then
-                Montant = Montant + Val(Replace(FormPrevisions.DGVDepenses.Item(1, i).Value, ",", "."))
+                Montant = Montant + Val(Replace(Replace(FormPrevisions.DGVDepenses.Item(1, i).Value, Devise, ""), ",", "."))
             End If
         Next
         If Devise = "$" Then
@@ -106,8 +106,8 @@ Module ModulePrevisions
 
         ' The balance is read back from the displayed totals, so it uses the same two-decimal
         ' values the user sees.
-        Dim Montant1# = Val(Replace(FormPrevisions.LabelTotalRessouces.Text, ",", "."))
-        Dim Montant2# = Val(Replace(FormPrevisions.LabelTotalDepenses.Text, ",", "."))
+        Dim Montant1# = Val(Replace(Replace(FormPrevisions.LabelTotalRessouces.Text, Devise, ""), ",", "."))
+        Dim Montant2# = Val(Replace(Replace(FormPrevisions.LabelTotalDepenses.Text, Devise, ""), ",", "."))
         If Devise = "$" Then
             FormPrevisions.LabelSolde.Text = Format((Montant1 - Montant2), Devise & "0.00")
         Else
