@@ -164,8 +164,8 @@ Partial Public Class Form1
             Count = Count + 25
             offset += 1
             ' offset counts the rows on this page, the Total row included. When it reaches
-            ' NouvellePage, the page is closed and the remaining rows go to the next call.
-            If offset = NouvellePage Then
+            ' NouvellePage and rows remain, the page is closed and they go to the next call.
+            If offset = NouvellePage And h < DGVDepenses.RowCount - 1 Then
 
                 'affiche les lingnes verticals
                 e.Graphics.DrawLine(Pens.Black, 50, 90, 50, Count - 5)
