@@ -1,0 +1,107 @@
+''' <summary>Jobs 9, 10, 11, 12, 15 and 16: forecasts, search, the yearly graph, printing, skins and About.</summary>
+Public Class ConsultationTests
+
+    Private Shared ReadOnly Fenetres As Global.Budget.My.MyProject.MyForms = Global.Budget.My.MyProject.Forms
+
+    <Fact>
+    Public Sub ForecastsBalanceAndAreSavedAndReadBack()
+        Demarrer()
+        Dim P = Fenetres.FormPrevisions
+        P.Show(F)
+        Saisir(P.DGVRessources, 0, P.DGVRessources.Rows.Add(), "Salary")
+        Saisir(P.DGVRessources, 1, 0, "1000")
+        Saisir(P.DGVDepenses, 0, P.DGVDepenses.Rows.Add(), "Car")
+        Saisir(P.DGVDepenses, 1, 0, "250,5")
+        Assert.Equal("$250.50", P.LabelTotalDepenses.Text)
+        Assert.Equal("$749.50", P.LabelSolde.Text)
+        P.ButtonRec.PerformClick()
+        P.Close()
+        Assert.True(F.Enabled)
+
+        P = Fenetres.FormPrevisions
+        P.Show(F)
+        Assert.Equal("Car", P.DGVDepenses(0, 0).Value)
+        Assert.Equal("$749.50", P.LabelSolde.Text)
+        P.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SearchFindsAWordInTheChosenYearWithItsDate()
+        Demarrer()
+        ModuleINI.SetValue("OBJETS", "0", "09¶Gift shop¶$40.00", Fichier("2012 3.ini"))
+        ModuleINI.SetValue("OBJETS", "1", "10¶Rent¶$400.00", Fichier("2012 3.ini"))
+        ModuleINI.SetValue("OBJETS", "Nbr", "1", Fichier("2012 3.ini"))
+        Dim S = Fenetres.FormSearch
+        S.Show(F)
+        S.ComboBox1.SelectedItem = 2012
+        S.TextBox1.Text = "GIFT"
+        S.ButtonRechercher.PerformClick()
+        Assert.Equal(1, S.DataGridView1.RowCount)
+        Assert.Equal("2012-03-09", S.DataGridView1(0, 0).Value)
+        Assert.Equal("One answer.", S.LabelRéponses.Text)
+        Assert.Equal("$40.00", S.LabelTotal.Text)
+
+        S.CheckBox1.Checked = True
+        S.ButtonRechercher.PerformClick()
+        Assert.Equal(0, S.DataGridView1.RowCount)
+        S.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GraphShowsTheYearsMonthsAndBalance()
+        Demarrer()
+        ModuleINI.SetValue("OBJETS", "TotalRessources", "$1000.00", Fichier("2013 3.ini"))
+        ModuleINI.SetValue("OBJETS", "TotalDépenses", "$400.00", Fichier("2013 3.ini"))
+        Dim G = Fenetres.FormGraphic
+        G.Show(F)
+        G.ComboBox1.SelectedItem = 2013
+        Assert.Equal("Graph of the year 2013", G.Text)
+        Assert.Equal(200, G.PictureBox1.Controls(2).Height)
+        Assert.Equal(80, G.PictureBox1.Controls(14).Height)
+        Assert.Equal("$600.00", G.LabelSolde.Text)
+        G.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PrintingSplitsTheExpensesIntoPagesOfTheChosenLines()
+        Vider()
+        F.DGVDepenses.Rows.Add("01", "Rent", "$500.00")
+        F.DGVDepenses.Rows.Add("02", "Bakery", "$3.00")
+        F.DGVDepenses.Rows.Add("03", "Phone", "$19.99")
+        Module1.NouvellePage = 2
+        Dim Apercu As New Printing.PreviewPrintController
+        F.PrintDocument1.PrintController = Apercu
+        Try
+            F.PrintDocument1.Print()
+            Assert.Equal(2, Apercu.GetPreviewPageInfo().Length)
+        Finally
+            Module1.NouvellePage = 37
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SkinMenuAppliesAndKeepsTheStyle()
+        Demarrer()
+        F.TSMenuItemHabillage.DropDownItems(2).PerformClick()
+        Try
+            Assert.Equal("Style 3", Module1.Style)
+            Assert.Equal("Style 3", ModuleINI.GetValue("OPTIONS", "Habillage"))
+            Assert.NotNull(F.TSMenuItemHabillage.DropDownItems(2).Image)
+            Assert.Null(F.TSMenuItemHabillage.DropDownItems(0).Image)
+        Finally
+            F.TSMenuItemHabillage.DropDownItems(0).PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsNameVersionAndStatus()
+        Demarrer()
+        Dim A = Fenetres.FormApropos
+        A.Show(F)
+        Assert.Equal("Budget", A.LabelName.Text)
+        Assert.Equal("Version 1.0.0", A.LabelVersion.Text)
+        Assert.Equal("Unregistered user", A.LabelStatut.Text)
+        A.Close()
+    End Sub
+
+End Class
