@@ -54,6 +54,7 @@ Module ModuleUpdate
 
         Dim fluxPrincipal As New IO.StreamReader(Reponse.GetResponseStream)
         Dim web = fluxPrincipal.ReadToEnd
+        Reponse.Close()
 
         ' A reply containing "Erreur" is a server failure. Only an exact match with ProductVersion
         ' counts as up to date.

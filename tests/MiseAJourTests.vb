@@ -26,11 +26,12 @@ Public Class MiseAJourTests
         Try
             Serveur.StandardOutput.ReadLine()
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & Port)
-            ModuleINI.DelValue("UPDATE", "Valeur")
-
-            ModuleUpdate.MiseAJour(True)
-
-            Assert.Equal(CStr(Semaine()), ModuleINI.GetValue("UPDATE", "Valeur"))
+            ' Three checks in a row: each one hands its connection back.
+            For Fois As Integer = 1 To 3
+                ModuleINI.DelValue("UPDATE", "Valeur")
+                ModuleUpdate.MiseAJour(True)
+                Assert.Equal(CStr(Semaine()), ModuleINI.GetValue("UPDATE", "Valeur"))
+            Next
         Finally
             Serveur.Kill()
         End Try
