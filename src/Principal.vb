@@ -19,6 +19,7 @@ Module Principal
             Request.GetResponse().Close()
             Return True
         Catch ex As Net.WebException When ex.Response IsNot Nothing
+            ex.Response.Close()
             Return True
         Catch ex As Exception
             msg = ex.Message
