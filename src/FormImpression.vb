@@ -11,7 +11,7 @@ Public Class FormImpression
         Me.Left = Form1.Left + Form1.Width / 2 - Me.Width / 2
 
         ' Form1_Load keeps NouvellePage between 1 and 37, the range of the control.
-        If NouvellePage >= 1 And NouvellePage <= 37 Then NumericUpDownLignes.Value = NouvellePage
+        NumericUpDownLignes.Value = NouvellePage
     End Sub
 
     Private Sub FormImpression_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

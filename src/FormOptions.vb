@@ -30,13 +30,13 @@ Public Class FormOptions
     End Sub
 
     ''' <summary>
-    ''' Reads an ARGB integer under COULEURS; 0, a missing key or a value out of range gives the
-    ''' default colour.
+    ''' Reads an ARGB integer under COULEURS as Colorie does; 0 or a missing key gives the default
+    ''' colour.
     ''' </summary>
     Private Function LireCouleur(ByVal Cle As String, ByVal Defaut As Color) As Color
-        Dim Valeur As Double = Val(GetValue("COULEURS", Cle, ""))
-        If Valeur = 0 Or Valeur < Integer.MinValue Or Valeur > Integer.MaxValue Then Return Defaut
-        Return Color.FromArgb(CInt(Valeur))
+        Dim Valeur As Long = Val(GetValue("COULEURS", Cle, ""))
+        If Valeur = 0 Then Return Defaut
+        Return Color.FromArgb(Valeur)
     End Function
 
     Private Sub ButtonCouleur_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCouleurDepenses.Click, ButtonCouleurVentilations.Click
