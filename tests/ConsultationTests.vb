@@ -59,6 +59,13 @@ Public Class ConsultationTests
         Assert.Equal(200, G.PictureBox1.Controls(2).Height)
         Assert.Equal(80, G.PictureBox1.Controls(14).Height)
         Assert.Equal("$600.00", G.LabelSolde.Text)
+        ' Each month's pair of bars stands over that month's label, and the full-scale bar reaches
+        ' the axis' top tick, 200 pixels above the bars' base.
+        Dim Mois() As Label = {G.Label1, G.Label2, G.Label3, G.Label4, G.Label5, G.Label6, G.Label7, G.Label8, G.Label9, G.Label10, G.Label11, G.Label12}
+        For i = 0 To 11
+            Assert.InRange(G.PictureBox1.Left + G.PictureBox1.Controls(i).Right, Mois(i).Left, Mois(i).Right)
+        Next
+        Assert.InRange(G.PictureBox1.Top + G.PictureBox1.Controls(2).Bottom - (G.LabelH10.Top + G.LabelH10.Height \ 2), 198, 202)
         G.Close()
     End Sub
 
