@@ -19,6 +19,11 @@ Partial Public Class Form1
 
         Dim intLabelWidth As Integer
 
+        ' The printable width, taken once; Mono leaves PrintableArea empty, so there the page's own
+        ' width stands in for it.
+        Dim LargeurImprimable As Integer = PrintDocument1.DefaultPageSettings.PrintableArea.Width
+        If LargeurImprimable = 0 Then LargeurImprimable = e.PageBounds.Width
+
         Count = 0
 
 
@@ -45,7 +50,7 @@ Partial Public Class Form1
         LabelTmp.Font = New Font("Times New Roman", 18, FontStyle.Bold, GraphicsUnit.Point)
 
         'affiche le nom du mois et l'année etc....'
-        Dim rect = New Rectangle(0, 30, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+        Dim rect = New Rectangle(0, 30, LargeurImprimable, LabelTmp.Height)
         ' Print coordinates are in hundredths of an inch by default, so the title is centred
         ' across the full printable width, 30 units (0.3 in) down the page.
         Format.Alignment = StringAlignment.Center
@@ -56,19 +61,19 @@ Partial Public Class Form1
         LabelTmp.Font = New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
 
         'affiche le titre : Expenditures'
-        rect = New Rectangle(50, 65, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+        rect = New Rectangle(50, 65, LargeurImprimable, LabelTmp.Height)
         Format.Alignment = StringAlignment.Near
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Red, rect, Format)
 
         'affiche la ligne horizontal
-        e.Graphics.DrawLine(Pens.Black, 50, 90, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, 90)
+        e.Graphics.DrawLine(Pens.Black, 50, 90, LargeurImprimable - 50, 90)
 
         LabelTmp.Text = "Dates"
         LabelTmp.Font = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
 
         'affiche le titre : Dates' en bleu fonce gras
-        rect = New Rectangle(54, 95, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+        rect = New Rectangle(54, 95, LargeurImprimable, LabelTmp.Height)
         Format.Alignment = StringAlignment.Near
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.MediumBlue, rect, Format)
@@ -78,7 +83,7 @@ Partial Public Class Form1
         LabelTmp.Font = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
 
         'affiche le titre : wording' en bleu fonce gras
-        rect = New Rectangle(0, 95, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+        rect = New Rectangle(0, 95, LargeurImprimable, LabelTmp.Height)
         Format.Alignment = StringAlignment.Center
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.MediumBlue, rect, Format)
@@ -90,13 +95,13 @@ Partial Public Class Form1
         LabelTmp.Font = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
 
         'affiche le titre : montant' en bleu fonce gras
-        rect = New Rectangle(0, 95, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 56, LabelTmp.Height)
+        rect = New Rectangle(0, 95, LargeurImprimable - 56, LabelTmp.Height)
         Format.Alignment = StringAlignment.Far
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.MediumBlue, rect, Format)
 
         'affiche la ligne horizontal
-        e.Graphics.DrawLine(Pens.Black, 50, 117, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, 117)
+        e.Graphics.DrawLine(Pens.Black, 50, 117, LargeurImprimable - 50, 117)
 
         ' The first row starts 5 units below the heading rule drawn at 117.
         Count = 122
@@ -111,7 +116,7 @@ Partial Public Class Form1
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche les depenses'
-                rect = New Rectangle(64, Count, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+                rect = New Rectangle(64, Count, LargeurImprimable, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Near
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Brown, rect, Format)
@@ -120,7 +125,7 @@ Partial Public Class Form1
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche les libelle'
-                rect = New Rectangle(112, Count, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+                rect = New Rectangle(112, Count, LargeurImprimable, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Near
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Green, rect, Format)
@@ -129,20 +134,20 @@ Partial Public Class Form1
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche les montant des depenses'
-                rect = New Rectangle(0, Count, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 54, LabelTmp.Height)
+                rect = New Rectangle(0, Count, LargeurImprimable - 54, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Far
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Blue, rect, Format)
 
                 'affiche la ligne horizontal
-                e.Graphics.DrawLine(Pens.Black, 50, (Count + 20), CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count + 20)
+                e.Graphics.DrawLine(Pens.Black, 50, (Count + 20), LargeurImprimable - 50, Count + 20)
                 'affiche le libelle : total'
             Else
                 LabelTmp.Text = "Total"
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche le texte : total''
-                rect = New Rectangle(64, Count, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+                rect = New Rectangle(64, Count, LargeurImprimable, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Near
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)
@@ -151,13 +156,13 @@ Partial Public Class Form1
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche le montant total pour les depenses''
-                rect = New Rectangle(0, Count, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 54, LabelTmp.Height)
+                rect = New Rectangle(0, Count, LargeurImprimable - 54, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Far
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Red, rect, Format)
 
                 'affiche la ligne horizontal
-                e.Graphics.DrawLine(Pens.Black, 50, (Count + 20), CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count + 20)
+                e.Graphics.DrawLine(Pens.Black, 50, (Count + 20), LargeurImprimable - 50, Count + 20)
                 'affiche le libelle : total'
             End If
             ' Each row is 25 units tall, and its underline sits at Count + 20.
@@ -170,14 +175,14 @@ Partial Public Class Form1
                 'affiche les lingnes verticals
                 e.Graphics.DrawLine(Pens.Black, 50, 90, 50, Count - 5)
                 e.Graphics.DrawLine(Pens.Black, 108, 90, 108, Count - 5)
-                e.Graphics.DrawLine(Pens.Black, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - (intLabelWidth + 62), 90, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - (intLabelWidth + 62), Count - 5)
-                e.Graphics.DrawLine(Pens.Black, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, 90, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count - 5)
+                e.Graphics.DrawLine(Pens.Black, LargeurImprimable - (intLabelWidth + 62), 90, LargeurImprimable - (intLabelWidth + 62), Count - 5)
+                e.Graphics.DrawLine(Pens.Black, LargeurImprimable - 50, 90, LargeurImprimable - 50, Count - 5)
 
                 LabelTmp.Text = "Sofware Budjet : http://www.budjet-app.example"
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche le text du site dans le coin gauche de la page
-                rect = New Rectangle(50, 1100, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+                rect = New Rectangle(50, 1100, LargeurImprimable, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Near
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)
@@ -187,7 +192,7 @@ Partial Public Class Form1
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche le numero de la page dans le coin droit
-                rect = New Rectangle(0, 1100, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, LabelTmp.Height)
+                rect = New Rectangle(0, 1100, LargeurImprimable - 50, LabelTmp.Height)
                 Format.Alignment = StringAlignment.Far
                 Format.LineAlignment = StringAlignment.Center
                 e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)
@@ -210,8 +215,8 @@ Partial Public Class Form1
         ' The date rule stops at Count - 30, one row short, so the Total label can span the date
         ' and label columns.
         e.Graphics.DrawLine(Pens.Black, 108, 90, 108, Count - 30)
-        e.Graphics.DrawLine(Pens.Black, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - (intLabelWidth + 62), 90, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - (intLabelWidth + 62), Count - 5)
-        e.Graphics.DrawLine(Pens.Black, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, 90, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count - 5)
+        e.Graphics.DrawLine(Pens.Black, LargeurImprimable - (intLabelWidth + 62), 90, LargeurImprimable - (intLabelWidth + 62), Count - 5)
+        e.Graphics.DrawLine(Pens.Black, LargeurImprimable - 50, 90, LargeurImprimable - 50, Count - 5)
 
         ' Income is drawn only on the page where the expense loop finishes. Its rows are not
         ' counted against NouvellePage, so they all go on this one page.
@@ -221,19 +226,19 @@ Partial Public Class Form1
             LabelTmp.Font = New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
 
             'affiche le titre : Ressources'
-            rect = New Rectangle(50, (Count + 10), PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+            rect = New Rectangle(50, (Count + 10), LargeurImprimable, LabelTmp.Height)
             Format.Alignment = StringAlignment.Near
             Format.LineAlignment = StringAlignment.Center
             e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Red, rect, Format)
 
             'affiche la ligne du haut'
-            e.Graphics.DrawLine(Pens.Black, 50, (Count + 33), CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count + 33)
+            e.Graphics.DrawLine(Pens.Black, 50, (Count + 33), LargeurImprimable - 50, Count + 33)
 
             LabelTmp.Text = "Wording"
             LabelTmp.Font = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
 
             'affiche le texte wording pour les ressources'
-            rect = New Rectangle(54, (Count + 40), PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+            rect = New Rectangle(54, (Count + 40), LargeurImprimable, LabelTmp.Height)
             Format.Alignment = StringAlignment.Near
             Format.LineAlignment = StringAlignment.Center
             e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.MediumBlue, rect, Format)
@@ -242,13 +247,13 @@ Partial Public Class Form1
             LabelTmp.Font = New Font("Arial", 12, FontStyle.Bold, GraphicsUnit.Point)
 
             'affiche le texte amount pour les ressources'
-            rect = New Rectangle(0, (Count + 40), CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 56, LabelTmp.Height)
+            rect = New Rectangle(0, (Count + 40), LargeurImprimable - 56, LabelTmp.Height)
             Format.Alignment = StringAlignment.Far
             Format.LineAlignment = StringAlignment.Center
             e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.MediumBlue, rect, Format)
 
             'affiche la ligne du bas'
-            e.Graphics.DrawLine(Pens.Black, 50, Count + 62, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count + 62)
+            e.Graphics.DrawLine(Pens.Black, 50, Count + 62, LargeurImprimable - 50, Count + 62)
 
             ' Count moves to the lower heading rule. The first income row starts 6 units below it.
             Count = Count + 62
@@ -260,7 +265,7 @@ Partial Public Class Form1
                     LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                     'affiche les libelle'
-                    rect = New Rectangle(64, LineOffset, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+                    rect = New Rectangle(64, LineOffset, LargeurImprimable, LabelTmp.Height)
                     Format.Alignment = StringAlignment.Near
                     Format.LineAlignment = StringAlignment.Center
                     e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Green, rect, Format)
@@ -269,19 +274,19 @@ Partial Public Class Form1
                     LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                     'affiche les montant des ressources'
-                    rect = New Rectangle(0, LineOffset, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 54, LabelTmp.Height)
+                    rect = New Rectangle(0, LineOffset, LargeurImprimable - 54, LabelTmp.Height)
                     Format.Alignment = StringAlignment.Far
                     Format.LineAlignment = StringAlignment.Center
                     e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Blue, rect, Format)
 
                     'affiche la ligne horizontal
-                    e.Graphics.DrawLine(Pens.Black, 50, (LineOffset + 20), CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, LineOffset + 20)
+                    e.Graphics.DrawLine(Pens.Black, 50, (LineOffset + 20), LargeurImprimable - 50, LineOffset + 20)
                 Else
                     LabelTmp.Text = "Total"
                     LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                     'affiche le texte : total''
-                    rect = New Rectangle(64, LineOffset, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+                    rect = New Rectangle(64, LineOffset, LargeurImprimable, LabelTmp.Height)
                     Format.Alignment = StringAlignment.Near
                     Format.LineAlignment = StringAlignment.Center
                     e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)
@@ -290,13 +295,13 @@ Partial Public Class Form1
                     LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                     'affiche le montant total pour les ressources''
-                    rect = New Rectangle(0, LineOffset, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 54, LabelTmp.Height)
+                    rect = New Rectangle(0, LineOffset, LargeurImprimable - 54, LabelTmp.Height)
                     Format.Alignment = StringAlignment.Far
                     Format.LineAlignment = StringAlignment.Center
                     e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Red, rect, Format)
 
                     'affiche la ligne horizontal
-                    e.Graphics.DrawLine(Pens.Black, 50, (LineOffset + 20), CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, LineOffset + 20)
+                    e.Graphics.DrawLine(Pens.Black, 50, (LineOffset + 20), LargeurImprimable - 50, LineOffset + 20)
                 End If
                 ' Same 25-unit row pitch as the expenses.
                 LineOffset = LineOffset + 25
@@ -304,8 +309,8 @@ Partial Public Class Form1
 
             'affiche les lignes verticals
             e.Graphics.DrawLine(Pens.Black, 50, (Count - 29), 50, LineOffset - 5)
-            e.Graphics.DrawLine(Pens.Black, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - (intLabelWidth + 62), Count - 29, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - (intLabelWidth + 62), LineOffset - 5)
-            e.Graphics.DrawLine(Pens.Black, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, Count - 29, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, LineOffset - 5)
+            e.Graphics.DrawLine(Pens.Black, LargeurImprimable - (intLabelWidth + 62), Count - 29, LargeurImprimable - (intLabelWidth + 62), LineOffset - 5)
+            e.Graphics.DrawLine(Pens.Black, LargeurImprimable - 50, Count - 29, LargeurImprimable - 50, LineOffset - 5)
         End If
 
         ' The last page gets the same footer and page number as continued pages.
@@ -313,7 +318,7 @@ Partial Public Class Form1
         LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
         'affiche le text du site dans le coin gauche de la page
-        rect = New Rectangle(50, 1100, PrintDocument1.DefaultPageSettings.PrintableArea.Width, LabelTmp.Height)
+        rect = New Rectangle(50, 1100, LargeurImprimable, LabelTmp.Height)
         Format.Alignment = StringAlignment.Near
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)
@@ -323,7 +328,7 @@ Partial Public Class Form1
         LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
         'affiche le numero de la page dans le coin droit
-        rect = New Rectangle(0, 1100, CInt(PrintDocument1.DefaultPageSettings.PrintableArea.Width) - 50, LabelTmp.Height)
+        rect = New Rectangle(0, 1100, LargeurImprimable - 50, LabelTmp.Height)
         Format.Alignment = StringAlignment.Far
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)

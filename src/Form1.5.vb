@@ -32,6 +32,8 @@ Partial Public Class Form1
         With PrintPreviewDialog1
             .WindowState = FormWindowState.Maximized
             .Document = PrintDocument1
+            ' Mono's preview keeps whatever controller the document holds, so it is set each time.
+            PrintDocument1.PrintController = New Printing.PreviewPrintController
             .ShowDialog()
         End With
 
@@ -58,6 +60,8 @@ Partial Public Class Form1
         With PrintPreviewDialog1
             .WindowState = FormWindowState.Maximized
             .Document = PrintDocument1
+            ' Mono's preview keeps whatever controller the document holds, so it is set each time.
+            PrintDocument1.PrintController = New Printing.PreviewPrintController
             .ShowDialog()
         End With
 
@@ -88,6 +92,7 @@ Partial Public Class Form1
             .Document.DefaultPageSettings.Landscape = False
             ' Only OK prints; Cancel leaves the job unprinted.
             If (.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+                .Document.PrintController = New Printing.StandardPrintController
                 .Document.Print()
             End If
         End With
@@ -116,6 +121,7 @@ Partial Public Class Form1
             .Document = PrintDocument1
             .Document.DefaultPageSettings.Landscape = False
             If (.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+                .Document.PrintController = New Printing.StandardPrintController
                 .Document.Print()
             End If
         End With

@@ -76,14 +76,27 @@ Public Class ConsultationTests
         F.DGVDepenses.Rows.Add("02", "Bakery", "$3.00")
         F.DGVDepenses.Rows.Add("03", "Phone", "$19.99")
         Module1.NouvellePage = 2
-        Dim Apercu As New Printing.PreviewPrintController
-        F.PrintDocument1.PrintController = Apercu
         Try
-            F.PrintDocument1.Print()
-            Assert.Equal(2, Apercu.GetPreviewPageInfo().Length)
+            Assert.Equal(2, Apercu().Length)
         Finally
             Module1.NouvellePage = 37
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintedAmountsStandInThePagesRightPart()
+        Vider()
+        F.DGVDepenses.Rows.Add("01", "Rent", "$500.00")
+        Dim Page As New Bitmap(Apercu()(0).Image)
+        ' The amounts are drawn in blue, below the headings, right-aligned against the amount column.
+        Dim Encre As Integer = 0
+        For x = Page.Width \ 2 To Page.Width - 1
+            For y = 120 To 150
+                Dim c = Page.GetPixel(x, y)
+                If c.B > 200 And c.R < 100 And c.G < 100 Then Encre += 1
+            Next
+        Next
+        Assert.True(Encre > 20, "No amount in the page's right half.")
     End Sub
 
     <Fact>

@@ -40,6 +40,18 @@ Module Programme
         Grille.EndEdit()
     End Sub
 
+    ''' <summary>
+    ''' Previews PrintDocument1 from its first line, as each print menu starts a job (the line
+    ''' reached by the last job is a private field of Form1), and returns its pages.
+    ''' </summary>
+    Public Function Apercu() As Printing.PreviewPageInfo()
+        GetType(Global.Budget.Form1).GetField("LimitePage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F, 0)
+        Dim Controleur As New Printing.PreviewPrintController
+        F.PrintDocument1.PrintController = Controleur
+        F.PrintDocument1.Print()
+        Return Controleur.GetPreviewPageInfo()
+    End Function
+
     ''' <summary>Empties the three grids, totals them again and marks nothing as unsaved.</summary>
     Public Sub Vider()
         Demarrer()
