@@ -144,10 +144,10 @@ Partial Public Class Form1
     '======================================================================== AFFICHE L'AIDE
     Private Sub TSMenuItemAideFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMenuItemAideFile.Click
 
-        ' Process.Start opens the file with its associated program; a missing file or no
-        ' association raises an exception, which is shown as a message instead.
+        ' Ouvrir opens the file with the system's program; a missing file or no program to start
+        ' raises an exception, which is shown as a message instead.
         Try
-            Diagnostics.Process.Start(Application.StartupPath & "\Aide.pdf")
+            Ouvrir(Application.StartupPath & "\Aide.pdf")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -160,7 +160,7 @@ Partial Public Class Form1
     Private Sub TSMenuItemSiteWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMenuItemSiteWeb.Click
 
         ' Le Web
-        Diagnostics.Process.Start(SiteWeb)
+        Ouvrir(SiteWeb)
 
         Exit Sub
 
@@ -170,7 +170,7 @@ Partial Public Class Form1
     Private Sub TSMenuItemHistorique_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMenuItemHistorique.Click
 
         Try
-            Diagnostics.Process.Start(Application.StartupPath & "\Historique.txt")
+            Ouvrir(Application.StartupPath & "\Historique.txt")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try

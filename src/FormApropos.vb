@@ -39,7 +39,7 @@ Public Class FormApropos
 
 
     Private Sub LabelSiteWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelSiteWeb.Click
-        Diagnostics.Process.Start(SiteWeb)
+        Ouvrir(SiteWeb)
         Exit Sub
     End Sub
 End Class

@@ -65,7 +65,7 @@ Module ModuleUpdate
         Else
             ' Shown even during the silent check, because a newer version always prompts.
             If MsgBox("An update is available. Do you want to download it?", vbYesNo + vbInformation) = MsgBoxResult.Yes Then
-                System.Diagnostics.Process.Start(SiteWeb)
+                Ouvrir(SiteWeb)
             End If
         End If
     End Sub

@@ -27,5 +27,17 @@ Module Principal
         End Try
     End Function
 
+    ''' <summary>
+    ''' Opens a file or an address with the system's program. Mono cannot shell-open one on Unix,
+    ''' so there xdg-open is started with it, a path's backslashes turned into the system's separator.
+    ''' </summary>
+    Public Sub Ouvrir(ByVal Cible As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & Cible.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+        Else
+            Process.Start(Cible)
+        End If
+    End Sub
+
 
 End Module
