@@ -30,10 +30,13 @@ Module Principal
     ''' <summary>
     ''' Opens a file or an address with the system's program. Mono cannot shell-open one on Unix,
     ''' so there xdg-open is started with it, a path's backslashes turned into the system's separator.
+    ''' xdg-open only writes that a file is missing, so a missing file raises here, as Process.Start does.
     ''' </summary>
     Public Sub Ouvrir(ByVal Cible As String)
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            Process.Start("xdg-open", """" & Cible.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+            Dim Chemin As String = Cible.Replace("\", IO.Path.DirectorySeparatorChar)
+            If IO.Path.IsPathRooted(Chemin) AndAlso Not IO.File.Exists(Chemin) Then Throw New IO.FileNotFoundException("Could not find file '" & Chemin & "'.", Chemin)
+            Process.Start("xdg-open", """" & Chemin & """")
         Else
             Process.Start(Cible)
         End If
