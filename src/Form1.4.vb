@@ -216,9 +216,10 @@ Partial Public Class Form1
 
             If e.ColumnIndex = 2 Then
 
-                ' Val reads only a dot as the decimal separator, so "12,5" becomes "12.5" and
-                ' gives 12.5 rather than 12.
-                Montant = Val(Replace(DGVDepenses.Item(2, e.RowIndex).Value, ",", "."))
+                ' The currency symbol is removed, so an amount already formatted reads back. Val
+                ' reads only a dot as the decimal separator, so "12,5" becomes "12.5" and gives
+                ' 12.5 rather than 12.
+                Montant = Val(Replace(Replace(DGVDepenses.Item(2, e.RowIndex).Value, Devise, ""), ",", "."))
 
                 If Devise = "$" Then
                     ' The dollar sign goes before the amount; any other symbol goes after it,
@@ -280,7 +281,7 @@ Partial Public Class Form1
 
         If e.ColumnIndex = 2 Then
 
-            Montant = Val(Replace(DGVVentilations.Item(2, e.RowIndex).Value, ",", "."))
+            Montant = Val(Replace(Replace(DGVVentilations.Item(2, e.RowIndex).Value, Devise, ""), ",", "."))
 
             If Devise = "$" Then
                 DGVVentilations.Item(2, e.RowIndex).Value = Format(Montant, Devise & "0.00")
@@ -305,7 +306,7 @@ Partial Public Class Form1
 
         If e.ColumnIndex = 1 Then
 
-            Montant = Val(Replace(DGVRessources.Item(1, e.RowIndex).Value, ",", "."))
+            Montant = Val(Replace(Replace(DGVRessources.Item(1, e.RowIndex).Value, Devise, ""), ",", "."))
 
             If Devise = "$" Then
                 DGVRessources.Item(1, e.RowIndex).Value = Format(Montant, Devise & "0.00")

@@ -55,10 +55,10 @@ Public Class FormPrevisions
     Private Sub DGVDepenses_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVDepenses.CellEndEdit
         Dim value As Double
         If e.ColumnIndex = 1 Then
-            ' Val reads only a dot as decimal separator and stops at the first character it does
-            ' not recognise, so "12,50 €" becomes "12.50 €" and yields 12.5; text with no leading
-            ' number yields 0.
-            value = Val(Replace(DGVDepenses(1, e.RowIndex).Value, ",", "."))
+            ' The currency symbol is removed, so "$12.50" or "12,50 €" reads back. Val reads only
+            ' a dot as decimal separator and stops at the first character it does not recognise,
+            ' so "12,50" becomes "12.50" and yields 12.5; text with no leading number yields 0.
+            value = Val(Replace(Replace(DGVDepenses(1, e.RowIndex).Value, Devise, ""), ",", "."))
             ' The dollar sign goes before the amount, any other currency after it with a space.
             If Devise = "$" Then
                 DGVDepenses(1, e.RowIndex).Value = Format(value, Devise + "0.00")
@@ -73,7 +73,7 @@ Public Class FormPrevisions
     Private Sub DGVRessources_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVRessources.CellEndEdit
         Dim value As Double
         If e.ColumnIndex = 1 Then
-            value = Val(Replace(DGVRessources(1, e.RowIndex).Value, ",", "."))
+            value = Val(Replace(Replace(DGVRessources(1, e.RowIndex).Value, Devise, ""), ",", "."))
             If Devise = "$" Then
                 DGVRessources(1, e.RowIndex).Value = Format(value, Devise + "0.00")
             Else

@@ -12,6 +12,9 @@ Public Class ConsultationTests
         Saisir(P.DGVRessources, 1, 0, "1000")
         Saisir(P.DGVDepenses, 0, P.DGVDepenses.Rows.Add(), "Car")
         Saisir(P.DGVDepenses, 1, 0, "250,5")
+        ' Editing a formatted amount again keeps it.
+        Saisir(P.DGVDepenses, 1, 0, "$250.50")
+        Saisir(P.DGVRessources, 1, 0, "$1000.00")
         Assert.Equal("$250.50", P.LabelTotalDepenses.Text)
         Assert.Equal("$749.50", P.LabelSolde.Text)
         P.ButtonRec.PerformClick()

@@ -27,6 +27,8 @@ Public Class MoisTests
         Saisir(F.DGVDepenses, 0, 0, "7")
         Saisir(F.DGVDepenses, 1, 0, "Rent")
         Saisir(F.DGVDepenses, 2, 0, "500,5")
+        ' Editing a formatted amount again keeps it.
+        Saisir(F.DGVDepenses, 2, 0, "$500.50")
         Saisir(F.DGVDepenses, 0, 1, "12")
         Saisir(F.DGVDepenses, 1, 1, "Bakery")
         Saisir(F.DGVDepenses, 2, 1, "20")
@@ -64,6 +66,7 @@ Public Class MoisTests
         Saisir(F.DGVVentilations, 0, 1, "31")
         Saisir(F.DGVVentilations, 1, 1, "Phone")
         Saisir(F.DGVVentilations, 2, 1, "19.99")
+        Saisir(F.DGVVentilations, 2, 1, "$19.99")
         Assert.Equal(Color.White, F.DGVVentilations.Rows(0).DefaultCellStyle.BackColor)
         Assert.Equal(Color.Gold, F.DGVVentilations.Rows(1).DefaultCellStyle.BackColor)
         Assert.Equal("$49.99", F.LabelTotalVentilations.Text)
@@ -107,6 +110,7 @@ Public Class MoisTests
         Vider()
         Saisir(F.DGVRessources, 0, F.DGVRessources.Rows.Add(), "Salary")
         Saisir(F.DGVRessources, 1, 0, "1200,5")
+        Saisir(F.DGVRessources, 1, 0, "$1200.50")
         Assert.Equal("$1200.50", F.LabelTotalRessouces.Text)
         Assert.Equal("$1200.50", F.LabelSolde.Text)
 
