@@ -328,8 +328,9 @@ Partial Public Class Form1
 
             Dim i As Windows.Forms.DataGridView.HitTestInfo = DGVDepenses.HitTest(e.X, e.Y)
 
-            ' Right-clicking a cell selects it; clicks on headers or empty space leave the
-            ' selection as it was.
+            ' Right-clicking a cell makes it current, as the menu's items act on the current cell,
+            ' and selects it; clicks on headers or empty space leave the selection as it was.
+            If i.Type = DataGridViewHitTestType.Cell Then DGVDepenses.CurrentCell = DGVDepenses.Rows(i.RowIndex).Cells(i.ColumnIndex)
             If i.Type = DataGridViewHitTestType.Cell Then DGVDepenses.Rows(i.RowIndex).Cells(i.ColumnIndex).Selected = True
 
         End If
@@ -342,6 +343,7 @@ Partial Public Class Form1
 
             Dim i As Windows.Forms.DataGridView.HitTestInfo = DGVVentilations.HitTest(e.X, e.Y)
 
+            If i.Type = DataGridViewHitTestType.Cell Then DGVVentilations.CurrentCell = DGVVentilations.Rows(i.RowIndex).Cells(i.ColumnIndex)
             If i.Type = DataGridViewHitTestType.Cell Then DGVVentilations.Rows(i.RowIndex).Cells(i.ColumnIndex).Selected = True
 
         End If
@@ -354,6 +356,7 @@ Partial Public Class Form1
 
             Dim i As Windows.Forms.DataGridView.HitTestInfo = DGVRessources.HitTest(e.X, e.Y)
 
+            If i.Type = DataGridViewHitTestType.Cell Then DGVRessources.CurrentCell = DGVRessources.Rows(i.RowIndex).Cells(i.ColumnIndex)
             If i.Type = DataGridViewHitTestType.Cell Then DGVRessources.Rows(i.RowIndex).Cells(i.ColumnIndex).Selected = True
 
         End If

@@ -90,13 +90,14 @@ Public Class FormPrevisions
         ButtonRec.Enabled = True
     End Sub
     ''' <summary>
-    ''' A right click selects the cell under the pointer before the context menu opens; hits outside
-    ''' cells are ignored.
+    ''' A right click makes the cell under the pointer current and selects it before the context menu
+    ''' opens, so removal takes its row; hits outside cells are ignored.
     ''' </summary>
     Private Sub DGVDepenses_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGVDepenses.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Dim h As DataGridView.HitTestInfo = DGVDepenses.HitTest(e.X, e.Y)
             If h.Type = DataGridViewHitTestType.Cell Then
+                DGVDepenses.CurrentCell = DGVDepenses.Rows(h.RowIndex).Cells(h.ColumnIndex)
                 DGVDepenses.Rows(h.RowIndex).Cells(h.ColumnIndex).Selected = True
             End If
         End If
@@ -105,6 +106,7 @@ Public Class FormPrevisions
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Dim h As DataGridView.HitTestInfo = DGVRessources.HitTest(e.X, e.Y)
             If h.Type = DataGridViewHitTestType.Cell Then
+                DGVRessources.CurrentCell = DGVRessources.Rows(h.RowIndex).Cells(h.ColumnIndex)
                 DGVRessources.Rows(h.RowIndex).Cells(h.ColumnIndex).Selected = True
             End If
         End If

@@ -86,6 +86,7 @@ Public Class FormSearch
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Dim hti As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
             If hti.Type = DataGridViewHitTestType.Cell Then
+                DataGridView1.CurrentCell = DataGridView1.Rows(hti.RowIndex).Cells(hti.ColumnIndex)
                 DataGridView1.Rows(hti.RowIndex).Cells(hti.ColumnIndex).Selected = True
             End If
         End If
