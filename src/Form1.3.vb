@@ -178,7 +178,7 @@ Partial Public Class Form1
                 e.Graphics.DrawLine(Pens.Black, LargeurImprimable - (intLabelWidth + 62), 90, LargeurImprimable - (intLabelWidth + 62), Count - 5)
                 e.Graphics.DrawLine(Pens.Black, LargeurImprimable - 50, 90, LargeurImprimable - 50, Count - 5)
 
-                LabelTmp.Text = "Sofware Budjet : http://www.budjet-app.example"
+                LabelTmp.Text = "Software Budjet : http://www.budjet-app.example"
                 LabelTmp.Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point)
 
                 'affiche le text du site dans le coin gauche de la page
@@ -218,9 +218,11 @@ Partial Public Class Form1
         e.Graphics.DrawLine(Pens.Black, LargeurImprimable - (intLabelWidth + 62), 90, LargeurImprimable - (intLabelWidth + 62), Count - 5)
         e.Graphics.DrawLine(Pens.Black, LargeurImprimable - 50, 90, LargeurImprimable - 50, Count - 5)
 
-        ' Income is drawn only on the page where the expense loop finishes. Its rows are not
-        ' counted against NouvellePage, so they all go on this one page.
-        If PrintRessources = True Then
+        ' Income is drawn under the last expense rows, unless its rows, which are not counted
+        ' against NouvellePage, would run past the footer at 1100: then it goes on the next page,
+        ' where no expense row is left.
+        Dim RessourcesSuivantes As Boolean = PrintRessources And offset > 0 And Count + 68 + DGVRessources.RowCount * 25 > 1100
+        If PrintRessources = True And Not RessourcesSuivantes Then
 
             LabelTmp.Text = "Resources:"
             LabelTmp.Font = New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
@@ -332,6 +334,11 @@ Partial Public Class Form1
         Format.Alignment = StringAlignment.Far
         Format.LineAlignment = StringAlignment.Center
         e.Graphics.DrawString(LabelTmp.Text, LabelTmp.Font, Brushes.Black, rect, Format)
+
+        If RessourcesSuivantes Then
+            Page = Page + 1
+            e.HasMorePages = True
+        End If
 
     End Sub
 

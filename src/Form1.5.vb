@@ -54,6 +54,8 @@ Partial Public Class Form1
             I = I + NouvellePage
             TotalPages = TotalPages + 1
         Loop Until I > DGVDepenses.RowCount - 1
+        ' Income that would run past the footer under the last page's rows takes a page of its own.
+        If 190 + (DGVDepenses.RowCount - (TotalPages - 1) * NouvellePage + DGVRessources.RowCount) * 25 > 1100 Then TotalPages = TotalPages + 1
 
         PrintRessources = True
 
@@ -114,6 +116,8 @@ Partial Public Class Form1
             I = I + NouvellePage
             TotalPages = TotalPages + 1
         Loop Until I > DGVDepenses.RowCount - 1
+        ' Income that would run past the footer under the last page's rows takes a page of its own.
+        If 190 + (DGVDepenses.RowCount - (TotalPages - 1) * NouvellePage + DGVRessources.RowCount) * 25 > 1100 Then TotalPages = TotalPages + 1
 
         PrintRessources = True
 

@@ -84,6 +84,21 @@ Public Class ConsultationTests
         Finally
             Module1.NouvellePage = 37
         End Try
+
+        ' Income that would run past the footer under a full last page goes on a page of its own.
+        For i = 4 To 30
+            F.DGVDepenses.Rows.Add("04", "Bus", "$1.00")
+        Next
+        For i = 1 To 10
+            F.DGVRessources.Rows.Add("Salary", "$100.00")
+        Next
+        Dim Ressources = GetType(Global.Budget.Form1).GetField("PrintRessources", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Ressources.SetValue(F, True)
+        Try
+            Assert.Equal(2, Apercu().Length)
+        Finally
+            Ressources.SetValue(F, False)
+        End Try
     End Sub
 
     <Fact>
