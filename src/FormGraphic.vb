@@ -42,8 +42,9 @@ Public Class FormGraphic
         Dim i As Integer
         Dim MaxiT As Integer
 
-        ' A new ToolTip is created on every year change and attached to the twelve month labels.
-        Dim mon_infobulle As New ToolTip
+        ' One ToolTip per window, created on the first year shown; later changes replace its texts
+        ' on the twelve month labels.
+        Static mon_infobulle As New ToolTip
         Dim MontantEnCours As Double
 
         Me.Text = "Graph of the year " & ComboBox1.SelectedItem
@@ -69,8 +70,9 @@ Public Class FormGraphic
 
         ' The checks run from high to low, so the smallest threshold at or above MaxiT wins. Coeff
         ' is the amount per pixel: MaxiT 1500 gives Coeff 8, a tallest bar of 1500 / 8 = 187 px
-        ' and an axis top of 200 * 8 = 1600. Above 3000, Coeff stays at 15.
-        Dim Coeff As Integer = 15
+        ' and an axis top of 200 * 8 = 1600. Above 3000, Coeff is MaxiT / 200 rounded up, so the
+        ' tallest bar still fits the 200 pixels.
+        Dim Coeff As Integer = Math.Ceiling(MaxiT / 200)
         If MaxiT <= 3000 Then Coeff = 15
         If MaxiT <= 2800 Then Coeff = 14
         If MaxiT <= 2600 Then Coeff = 13
@@ -115,6 +117,10 @@ Public Class FormGraphic
             LabelH10.Text = 200 * Coeff & " " & Devise
         End If
 
+        ' The previous year's bars are disposed, so their window handles are released.
+        Do While PictureBox1.Controls.Count > 0
+            PictureBox1.Controls(0).Dispose()
+        Loop
         ' After clearing, indices 0 to 11 hold the income bars and 12 to 23 the spending bars. The
         ' later loops look bars up by these positions.
         PictureBox1.Controls.Clear()

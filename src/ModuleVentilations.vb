@@ -141,7 +141,7 @@ Module ModuleVentilations
         On Error Resume Next
         Dim ligne As Integer = 0
         Dim total As Double
-        Dim infobulle As New ToolTip
+        Static infobulle As New ToolTip
 
         For ligne = 0 To Form1.DGVVentilations.RowCount - 1
             If Form1.DGVVentilations.Item(2, ligne).Value <> "" Then

@@ -69,6 +69,12 @@ Public Class ConsultationTests
             Assert.InRange(G.PictureBox1.Left + G.PictureBox1.Controls(i).Right, Mois(i).Left, Mois(i).Right)
         Next
         Assert.InRange(G.PictureBox1.Top + G.PictureBox1.Controls(2).Bottom - (G.LabelH10.Top + G.LabelH10.Height \ 2), 198, 202)
+
+        ' Above 3000 the scale still fits the tallest bar in the 200 pixels.
+        ModuleINI.SetValue("OBJETS", "TotalRessources", "$5000.00", Fichier("2014 3.ini"))
+        G.ComboBox1.SelectedItem = 2014
+        Assert.Equal(200, G.PictureBox1.Controls(2).Height)
+        Assert.Equal("$5000", G.LabelH10.Text)
         G.Close()
     End Sub
 
