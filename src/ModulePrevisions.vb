@@ -57,7 +57,7 @@ Module ModulePrevisions
                 FormPrevisions.DGVRessources.Item(1, Result).Value = Contenu(1)
             End If
         Next
-        Form1.DGVRessources.ClearSelection()
+        FormPrevisions.DGVRessources.ClearSelection()
 
         Nmr = Val(GetValue("DEPENSES", "Nbr", Fichier))
         For i = 0 To Nmr
@@ -68,7 +68,7 @@ Module ModulePrevisions
                 FormPrevisions.DGVDepenses.Item(1, Result).Value = Contenu(1)
             End If
         Next
-        Form1.DGVDepenses.ClearSelection()
+        FormPrevisions.DGVDepenses.ClearSelection()
         ' Totals and the balance are recomputed once both grids are filled.
         Calculs()
     End Sub

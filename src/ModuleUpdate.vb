@@ -59,7 +59,7 @@ Module ModuleUpdate
         ' A reply containing "Erreur" is a server failure. Only an exact match with ProductVersion
         ' counts as up to date.
         If web.Contains("Erreur") Then
-            If AfficheMsg Then MsgBox("A connection error has occurred. Please wait and try again later.", vbYesNo + vbInformation)
+            If AfficheMsg Then MsgBox("A connection error has occurred. Please wait and try again later.", vbInformation)
         ElseIf web = Application.ProductVersion Then
             If AfficheMsg Then MsgBox("The program is updated.", vbInformation)
         Else
