@@ -126,7 +126,7 @@ Partial Public Class Form1
         ' only dirty flags checked here.
         If ButtonRecDepenses.Enabled = True Or ButtonRecVentilations.Enabled = True Or ButtonRecRessources.Enabled = True Then
 
-            Rep = MsgBox("Do you want to save changes?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question + MsgBoxStyle.OkCancel)
+            Rep = MsgBox("Do you want to save changes?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
 
             If Rep = MsgBoxResult.Cancel Then
                 ' Cancel keeps the form open without saving anything.

@@ -28,9 +28,7 @@ Public Class FormPrevisions
         ' Stays 0 when nothing is unsaved, which is not Cancel, so Form1 is enabled again below.
         Dim FClose As MsgBoxResult
         If ButtonRec.Enabled = True Then
-            ' AbortRetryIgnore (2) plus OkCancel (1) gives 3, the YesNoCancel style, so the answer
-            ' is Yes, No or Cancel.
-            FClose = MsgBox("Do you want to save before leaving this page?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.Question)
+            FClose = MsgBox("Do you want to save before leaving this page?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
             If FClose = MsgBoxResult.Yes Then
                 'Enregistrement
                 Call ModulePrevisions.Enregistrements()
@@ -128,9 +126,8 @@ Public Class FormPrevisions
                 ButtonRec.Enabled = True
             End If
         Catch ex As Exception
-            ' 48 is the Exclamation style; a failed removal, such as with no current row, is
-            ' reported here rather than raised.
-            MsgBox(ex.Message, 48)
+            ' A failed removal, such as with no current row, is reported here rather than raised.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
     Private Sub TSMenuItemRTrier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMenuItemRTrier.Click
@@ -144,7 +141,7 @@ Public Class FormPrevisions
                 ButtonRec.Enabled = True
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, 48)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class
