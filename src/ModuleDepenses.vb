@@ -109,15 +109,15 @@ Module ModuleDepenses
         Dim Fichier As String = Application.StartupPath & "\Données\" & Annee & " " & Mois & ".ini"
         Dim i As Integer
         Dim j As Integer
-        Dim Owen As String
+        Dim Ligne As String
 
         ' The section is cleared first so keys left from a longer previous list don't survive.
         DelSection("OBJETS", Fichier)
         For i = 0 To Form1.DGVDepenses.RowCount - 1
             ' The new-row placeholder is always last, so saving stops there.
             If Form1.DGVDepenses.Rows(i).IsNewRow Then Exit For
-            Owen = Form1.DGVDepenses.Item(0, i).Value & "¶" & Form1.DGVDepenses.Item(1, i).Value & "¶" & Form1.DGVDepenses.Item(2, i).Value
-            SetValue("OBJETS", i, Owen, Fichier)
+            Ligne = Form1.DGVDepenses.Item(0, i).Value & "¶" & Form1.DGVDepenses.Item(1, i).Value & "¶" & Form1.DGVDepenses.Item(2, i).Value
+            SetValue("OBJETS", i, Ligne, Fichier)
             j += 1
         Next
         ' With no rows this writes -1, so the load loop runs zero times.
@@ -130,8 +130,8 @@ Module ModuleDepenses
         DelSection("RESSOURCES", Fichier)
         For i = 0 To Form1.DGVRessources.RowCount - 1
             If Form1.DGVRessources.Rows(i).IsNewRow Then Exit For
-            Owen = Form1.DGVRessources.Item(0, i).Value & "¶" & Form1.DGVRessources.Item(1, i).Value
-            SetValue("RESSOURCES", i, Owen, Fichier)
+            Ligne = Form1.DGVRessources.Item(0, i).Value & "¶" & Form1.DGVRessources.Item(1, i).Value
+            SetValue("RESSOURCES", i, Ligne, Fichier)
             j += 1
         Next
         SetValue("RESSOURCES", "Nbr", j - 1, Fichier)

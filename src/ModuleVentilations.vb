@@ -145,11 +145,10 @@ Module ModuleVentilations
 
         For ligne = 0 To Form1.DGVVentilations.RowCount - 1
             If Form1.DGVVentilations.Item(2, ligne).Value <> "" Then
-                Dim jourtd As Double = Val(Form1.DGVVentilations.Item(0, ligne).Value)
-                Dim Date1 As Date = DateValue(Now)
-                Dim jour As Integer = Date1.Day  'td = trie date
+                Dim jourVentilation As Double = Val(Form1.DGVVentilations.Item(0, ligne).Value)
+                Dim jour As Integer = DateValue(Now).Day
                 ' Only items not yet due this month count.
-                If jourtd > jour Then total = total + Trim(Form1.DGVVentilations.Item(2, ligne).Value.Replace(Devise, ""))
+                If jourVentilation > jour Then total = total + Trim(Form1.DGVVentilations.Item(2, ligne).Value.Replace(Devise, ""))
             End If
         Next
 
