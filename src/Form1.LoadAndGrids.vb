@@ -499,7 +499,7 @@ Partial Public Class Form1
 
             ' Adds the amounts of every row whose wording matches the current row's, ignoring
             ' case; as it goes, the wording of every row is turned to upper case.
-            For i = 0 To DGVDepenses.RowCount - 1 Step 1
+            For i = 0 To DGVDepenses.RowCount - 1
 
                 With DGVDepenses.Item(1, DGVDepenses.CurrentRow.Index)
                     .Value = UCase(.Value)
@@ -522,9 +522,9 @@ Partial Public Class Form1
 
         ' When the current cell is not in the amount column, the total stays 0 and 0 is shown.
         If Devise = "$" Then
-            MsgBox("Total amount for " & "" & Chr(34) & "" & DGVDepenses.Item(1, DGVDepenses.CurrentRow.Index).Value & "" & Chr(34) & "" & ": " & "" & Format(Montant, Devise & "0.00"), MsgBoxStyle.Information)
+            MsgBox("Total amount for " & Chr(34) & DGVDepenses.Item(1, DGVDepenses.CurrentRow.Index).Value & Chr(34) & ": " & Format(Montant, Devise & "0.00"), MsgBoxStyle.Information)
         Else
-            MsgBox("Total amount for " & "" & Chr(34) & "" & DGVDepenses.Item(1, DGVDepenses.CurrentRow.Index).Value & "" & Chr(34) & "" & ": " & "" & Format(Montant, "0.00 " & Devise), MsgBoxStyle.Information)
+            MsgBox("Total amount for " & Chr(34) & DGVDepenses.Item(1, DGVDepenses.CurrentRow.Index).Value & Chr(34) & ": " & Format(Montant, "0.00 " & Devise), MsgBoxStyle.Information)
         End If
 
     End Sub

@@ -129,8 +129,7 @@ Public Class FormGraphic
             Dim Barre = New PictureBox
             PictureBox1.Controls.Add(Barre)
 
-            ' Controls(i) is the bar just added only because the collection was emptied first.
-            With CType(PictureBox1.Controls(i), PictureBox)
+            With Barre
                 .Visible = False
                 .BorderStyle = BorderStyle.Fixed3D
                 ' Int truncates: 1234 / 7 = 176.28 gives a 176 px bar.
@@ -158,7 +157,7 @@ Public Class FormGraphic
             Dim Barre = New PictureBox
             PictureBox1.Controls.Add(Barre)
 
-            With CType(PictureBox1.Controls(i), PictureBox)
+            With Barre
                 .Visible = False
                 .BorderStyle = BorderStyle.Fixed3D
                 .Height = Int(Val(TabDepenses.Item(i - 12)) / Coeff)
