@@ -1,4 +1,4 @@
-''' <summary>Jobs 9, 10, 11, 12, 15 and 16: forecasts, search, the yearly graph, printing, skins and About.</summary>
+''' <summary>Forecasts, search, the yearly graph, printing, skins and About.</summary>
 Public Class ConsultationTests
 
     Private Shared ReadOnly Fenetres As Global.Budget.My.MyProject.MyForms = Global.Budget.My.MyProject.Forms

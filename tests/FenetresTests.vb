@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-''' <summary>Jobs 8, 13, 14 and 17: the windows that Form1 opens for withdrawals, the popup, preferences, lines per page and registration.</summary>
+''' <summary>The windows that Form1 opens for withdrawals, the popup, preferences, lines per page and registration.</summary>
 Public Class FenetresTests
 
     Private Shared ReadOnly Fenetres As Global.Budget.My.MyProject.MyForms = Global.Budget.My.MyProject.Forms

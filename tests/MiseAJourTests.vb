@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports System.Net
 
-''' <summary>Job 18: the weekly update check, against the update server's stand-in or with none.</summary>
+''' <summary>The weekly update check, against the update server's stand-in or with none.</summary>
 Public Class MiseAJourTests
 
     Private Shared Function Semaine() As Integer

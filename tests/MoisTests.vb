@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 to 7: the start, the three grids, the ventilations, the grid menus and the month menus.</summary>
+''' <summary>The start, the three grids, the ventilations, the grid menus and the month menus.</summary>
 Public Class MoisTests
 
     <Fact>
